@@ -1,0 +1,126 @@
+Public Class Form6
+    Private myFormDragging As Boolean = False
+    Private myPointClicked As Point
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler Me.MouseDown, AddressOf Form6_MouseDown
+    End Sub
+
+    Private Sub Form6_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+        Dim filearray As String() = e.Data.GetData(DataFormats.FileDrop, True)
+        ' filecount is still 0 here, so this reads the upper bound of dimension 0: 3 dropped files
+        ' give 2.
+        Dim filecount As Integer = filearray.GetUpperBound(filecount)
+        Dim j As Integer
+        For j = 0 To filecount
+            PARTYBLaster.AxMediaPlayer1.mediaCollection.add(filearray(j))
+
+            Dim filetempname As String = System.IO.Path.GetFileName(filearray(j))
+            ' Loading each file fills currentMedia with its name; the last file dropped stays
+            ' current.
+            PARTYBLaster.AxMediaPlayer1.URL = filearray(j)
+            PlayList.ListBox1.Items.Add(PARTYBLaster.AxMediaPlayer1.currentMedia.name)
+            PlayList.urlArray(j) = filearray(j)
+            PlayList.mediaArray(j) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
+        Next
+        Timer1.Enabled = True
+
+
+        Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
+
+        ' After the loop j is one past filecount, which is the number dropped: 3 files give 3.
+        PlayList.count = j
+        PlayList.Show()
+
+        PARTYBLaster.PictureBox1.Hide()
+
+    End Sub
+    Private Sub Form6_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+        ' Only file drops get Copy; None keeps other data from being dropped here.
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            e.Effect = DragDropEffects.Copy
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+
+    Private Sub Form6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+
+    End Sub
+
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
+        ' An empty URL means nothing is loaded yet, so a file is asked for first.
+        If PARTYBLaster.AxMediaPlayer1.URL = "" Then
+
+            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.FileName <> "" Then
+                PARTYBLaster.Timer1.Enabled = True
+                PARTYBLaster.AxMediaPlayer1.URL = OpenFileDialog1.FileName
+                PARTYBLaster.PictureBox1.Hide()
+                PARTYBLaster.AxMediaPlayer1.mediaCollection.add(OpenFileDialog1.FileName)
+                PlayList.ListBox1.Items.Add(PARTYBLaster.AxMediaPlayer1.currentMedia.name)
+                PARTYBLaster.Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
+            Else
+            End If
+        Else
+            PARTYBLaster.TrackBar1.Enabled = True
+        End If
+        ' isPause is True while playing: this branch plays and sets it, the other pauses.
+        If PARTYBLaster.isPause <> True Then
+            Timer1.Enabled = True
+            PictureBox5.Visible = True
+            PARTYBLaster.AxMediaPlayer1.Ctlcontrols.play()
+
+            PARTYBLaster.PictureBox1.Hide()
+
+            If PARTYBLaster.AxMediaPlayer1.currentMedia.name <> "" Then
+                PARTYBLaster.Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
+            End If
+            PARTYBLaster.isPause = True
+            PARTYBLaster.stopButton.Enabled = True
+            PARTYBLaster.fullButton.Enabled = True
+        Else
+            PARTYBLaster.isPause = False
+            PARTYBLaster.AxMediaPlayer1.Ctlcontrols.pause()
+            PARTYBLaster.Timer1.Enabled = False
+            PARTYBLaster.fullButton.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Clearing isPause lets the next Label1 click resume playback.
+    ''' </summary>
+    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
+        PARTYBLaster.isPause = False
+        PARTYBLaster.AxMediaPlayer1.Ctlcontrols.pause()
+        Timer1.Enabled = False
+        PARTYBLaster.fullButton.Enabled = True
+        PictureBox5.Visible = False
+    End Sub
+
+    Private Sub Form6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+        If myFormDragging Then
+            Dim myNewPoint As Point = Me.PointToScreen(New Point(e.X, e.Y))
+            ' New position is the cursor minus the click point, caption height and border height:
+            ' click (10,5), caption 23, border 1 shifts by (-10,-29).
+            myNewPoint.Offset(myPointClicked.X * -1, ((myPointClicked.Y + SystemInformation.CaptionHeight) + SystemInformation.BorderSize.Height) * -1)
+            Me.Location = myNewPoint
+        End If
+    End Sub
+
+    Private Sub Form6_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+        myFormDragging = False
+    End Sub
+
+    ''' <summary>
+    ''' Returns to the full player and hides this compact window.
+    ''' </summary>
+    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
+        PARTYBLaster.Show()
+        Me.Hide()
+
+
+    End Sub
+End Class
