@@ -100,6 +100,12 @@ Public Class Form6
         PictureBox5.Visible = False
     End Sub
 
+    Private Sub Form6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Records where the press was and starts the drag that MouseMove follows.
+        myFormDragging = True
+        myPointClicked = New Point(e.X, e.Y)
+    End Sub
+
     Private Sub Form6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If myFormDragging Then
             Dim myNewPoint As Point = Me.PointToScreen(New Point(e.X, e.Y))

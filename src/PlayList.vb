@@ -289,6 +289,12 @@ Public Class PlayList
 
     End Sub
 
+    Private Sub PlayList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Records where the press was and starts the drag that MouseMove follows.
+        myFormDragging = True
+        myPointClicked = New Point(e.X, e.Y)
+    End Sub
+
     ''' <summary>
     ''' Worked example: a press at (40, 10) on the form with a caption height of 18 and a border
     ''' height of 1 places the form 40 left of and 29 above the pointer.
