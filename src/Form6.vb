@@ -21,16 +21,17 @@ Public Class Form6
             ' current.
             PARTYBLaster.AxMediaPlayer1.URL = filearray(j)
             PlayList.ListBox1.Items.Add(PARTYBLaster.AxMediaPlayer1.currentMedia.name)
-            PlayList.urlArray(j) = filearray(j)
-            PlayList.mediaArray(j) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
+            PlayList.urlArray(PlayList.count + j) = filearray(j)
+            PlayList.mediaArray(PlayList.count + j) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
         Next
         Timer1.Enabled = True
 
 
         Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
 
-        ' After the loop j is one past filecount, which is the number dropped: 3 files give 3.
-        PlayList.count = j
+        ' After the loop j is one past filecount, which is the number dropped: 3 files dropped on
+        ' a count of 1 fill slots 1 to 3 and leave count at 4.
+        PlayList.count = PlayList.count + j
         PlayList.Show()
 
         PARTYBLaster.PictureBox1.Hide()
