@@ -22,4 +22,43 @@ Public Class CompactWindowTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PlayLabelAsksForAFileThenTogglesPlayAndPause()
+        Ui.Run(Sub()
+                   Dim main As PARTYBLaster = My.Forms.PARTYBLaster
+                   Dim compact As Form6 = My.Forms.Form6
+                   Dim player As AxWindowsMediaPlayer = main.AxMediaPlayer1
+                   compact.Show()
+                   Dim one As String = Ui.Wav("one")
+                   Ui.AnswerDialog(one)
+                   Ui.Raise(compact.Label1, "Click")
+                   Assert.Equal(one, player.URL)
+                   Assert.Equal(PlayState.Playing, player.Ctlcontrols.playState)
+                   Assert.True(main.isPause)
+                   Assert.Equal("one", main.Label2.Text)
+                   Ui.Raise(compact.Label1, "Click")
+                   Assert.Equal(PlayState.Paused, player.Ctlcontrols.playState)
+                   Assert.False(main.isPause)
+                   Ui.Raise(compact.Label1, "Click")
+                   Assert.Equal(PlayState.Playing, player.Ctlcontrols.playState)
+                   Assert.True(compact.PictureBox5.Visible)
+                   Ui.Raise(compact.PictureBox5, "Click")
+                   Assert.Equal(PlayState.Paused, player.Ctlcontrols.playState)
+                   Assert.False(main.isPause)
+                   Assert.False(compact.PictureBox5.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CompactWindowDragsAndLeadsBackToTheMainWindow()
+        Ui.Run(Sub()
+                   Dim compact As Form6 = My.Forms.Form6
+                   compact.Show()
+                   Ui.DragAndCheck(compact)
+                   Ui.Raise(compact.Label2, "Click")
+                   Assert.True(My.Forms.PARTYBLaster.Visible)
+                   Assert.False(compact.Visible)
+               End Sub)
+    End Sub
+
 End Class

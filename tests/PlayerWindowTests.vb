@@ -14,4 +14,18 @@ Public Class PlayerWindowTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub MainWindowOpensThePlaylistAndTheCompactWindow()
+        Ui.Run(Sub()
+                   Dim main As PARTYBLaster = My.Forms.PARTYBLaster
+                   main.Show()
+                   Assert.False(My.Forms.PlayList.Visible)
+                   Ui.Raise(main.playlistButton, "Click")
+                   Assert.True(My.Forms.PlayList.Visible)
+                   Ui.Raise(main.compactButton, "Click")
+                   Assert.True(My.Forms.Form6.Visible)
+                   Assert.False(main.Visible)
+               End Sub)
+    End Sub
+
 End Class
