@@ -23,6 +23,7 @@ Partial Class PARTYBLaster
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PARTYBLaster))
         Me.AxMediaPlayer1 = New AxWMPLib.AxWindowsMediaPlayer()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.PictureBox5 = New System.Windows.Forms.PictureBox()
@@ -239,6 +240,7 @@ Partial Class PARTYBLaster
         Me.Controls.Add(Me.PictureBox5)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.AxMediaPlayer1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "PARTYBLaster"
         Me.Text = "DOM Player"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
