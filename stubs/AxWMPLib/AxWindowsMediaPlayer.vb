@@ -13,10 +13,8 @@ Namespace AxWMPLib
     Public Class AxWindowsMediaPlayer
         Inherits Control
 
-        Private loadedUrl As String = ""
-
         Public ReadOnly Property currentMedia As New Media
-        Public ReadOnly Property Ctlcontrols As New PlayerControls
+        Public ReadOnly Property Ctlcontrols As New PlayerControls(currentMedia)
         Public ReadOnly Property settings As New PlayerSettings
         Public ReadOnly Property mediaCollection As New List(Of String)
 
@@ -25,12 +23,10 @@ Namespace AxWMPLib
         ''' </summary>
         Public Property URL As String
             Get
-                Return loadedUrl
+                Return currentMedia.path
             End Get
             Set(ByVal value As String)
-                loadedUrl = If(value, "")
-                currentMedia.path = loadedUrl
-                Ctlcontrols.loaded = loadedUrl <> ""
+                currentMedia.path = If(value, "")
                 Ctlcontrols.stop()
                 If settings.autoStart Then Ctlcontrols.play()
             End Set
@@ -87,13 +83,17 @@ Namespace AxWMPLib
     End Class
 
     Public Class PlayerControls
-        Friend loaded As Boolean
+        Private ReadOnly media As Media
 
         Public Property currentPosition As Double
         Public Property playState As PlayState = PlayState.Stopped
 
+        Friend Sub New(ByVal media As Media)
+            Me.media = media
+        End Sub
+
         Public Sub play()
-            If loaded Then playState = PlayState.Playing
+            If media.path <> "" Then playState = PlayState.Playing
         End Sub
 
         Public Sub pause()
