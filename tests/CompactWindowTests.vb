@@ -11,7 +11,7 @@ Public Class CompactWindowTests
                    Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(one))
                    Ui.Raise(compact, "DragDrop", Ui.DropFiles(two, two))
                    Assert.Equal({one, two, two}, main.AxMediaPlayer1.mediaCollection)
-                   Assert.Equal({"one", "two", "two"}, list.ListBox1.Items.Cast(Of String)())
+                   Assert.Equal({"one", "two", "two"}, Ui.Rows(list))
                    Assert.Equal({one, two, two}, list.urlArray.Take(3))
                    Assert.Equal(3, list.count)
                    Assert.True(list.Visible)

@@ -1,9 +1,5 @@
 Public Class PlayListTests
 
-    Private Shared Function Rows(ByVal list As PlayList) As String()
-        Return list.ListBox1.Items.Cast(Of String)().ToArray()
-    End Function
-
     <Fact>
     Public Sub AddPictureLoadsAndPlaysTheChosenFile()
         Ui.Run(Sub()
@@ -14,7 +10,7 @@ Public Class PlayListTests
                    Dim one As String = Ui.Wav("one")
                    Ui.AnswerDialog(one)
                    Ui.Raise(list.add, "Click")
-                   Assert.Equal({"one"}, Rows(list))
+                   Assert.Equal({"one"}, Ui.Rows(list))
                    Assert.Equal(one, main.AxMediaPlayer1.URL)
                    Assert.Equal(PlayState.Playing, main.AxMediaPlayer1.Ctlcontrols.playState)
                    Assert.Equal("one", main.Label2.Text)
@@ -36,7 +32,7 @@ Public Class PlayListTests
                    Dim two As String = Ui.Wav("two")
                    Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(one))
                    Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(one, two))
-                   Assert.Equal({"one", "one", "two"}, Rows(list))
+                   Assert.Equal({"one", "one", "two"}, Ui.Rows(list))
                    Assert.Equal({one, one, two}, list.urlArray.Take(3))
                    Assert.Equal({"one", "one", "two"}, list.mediaArray.Take(3))
                    Assert.Equal(3, list.count)
@@ -79,7 +75,7 @@ Public Class PlayListTests
                    Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(one, two))
                    list.ListBox1.SelectedIndex = 0
                    Ui.Raise(list.ListBox1, "KeyUp", New KeyEventArgs(Keys.Delete))
-                   Assert.Equal({"two"}, Rows(list))
+                   Assert.Equal({"two"}, Ui.Rows(list))
                    Assert.Equal(two, main.AxMediaPlayer1.URL)
                    Assert.Equal("two", main.Label2.Text)
                    Assert.Equal(PlayState.Stopped, main.AxMediaPlayer1.Ctlcontrols.playState)
@@ -96,7 +92,7 @@ Public Class PlayListTests
                    list.ListBox1.SelectedIndex = 0
                    Ui.Raise(list.ListBox1, "DoubleClick")
                    Ui.Raise(list.del, "Click")
-                   Assert.Empty(Rows(list))
+                   Assert.Empty(Ui.Rows(list))
                    Assert.Equal("", main.AxMediaPlayer1.URL)
                    Assert.Equal("Ready", main.StatusBarPanel1.Text)
                    Assert.Equal("Ready", main.Label2.Text)
@@ -111,7 +107,7 @@ Public Class PlayListTests
                    Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(Ui.Wav("one")))
                    list.ListBox1.ClearSelected()
                    Ui.Raise(list.ListBox1, "KeyUp", New KeyEventArgs(Keys.Delete))
-                   Assert.Equal({"one"}, Rows(list))
+                   Assert.Equal({"one"}, Ui.Rows(list))
                    Assert.Equal(PlayState.Playing, main.AxMediaPlayer1.Ctlcontrols.playState)
                End Sub)
     End Sub
@@ -123,7 +119,7 @@ Public Class PlayListTests
                    Dim list As PlayList = My.Forms.PlayList
                    Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(Ui.Wav("one")))
                    Ui.Raise(list.clearButton, "Click")
-                   Assert.Empty(Rows(list))
+                   Assert.Empty(Ui.Rows(list))
                    Assert.Equal("", main.AxMediaPlayer1.URL)
                    Assert.Equal(PlayState.Stopped, main.AxMediaPlayer1.Ctlcontrols.playState)
                    Assert.Equal("Welcome to DomPlayer...", main.Label2.Text)
@@ -165,7 +161,7 @@ Public Class PlayListTests
                    Ui.AnswerDialog(Nothing)
                    Ui.Raise(My.Forms.Form6.Label1, "Click")
                    Assert.Equal("", main.AxMediaPlayer1.URL)
-                   Assert.Empty(Rows(My.Forms.PlayList))
+                   Assert.Empty(Ui.Rows(My.Forms.PlayList))
                End Sub)
     End Sub
 

@@ -42,6 +42,10 @@ Friend Module Ui
             .Invoke(target, New Object() {If(args, EventArgs.Empty)})
     End Sub
 
+    Function Rows(ByVal list As PlayList) As String()
+        Return list.ListBox1.Items.Cast(Of String)().ToArray()
+    End Function
+
     Function Drop(ByVal data As DataObject) As DragEventArgs
         Return New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
     End Function
