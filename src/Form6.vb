@@ -62,6 +62,9 @@ Public Class Form6
                 PARTYBLaster.PictureBox1.Hide()
                 PARTYBLaster.AxMediaPlayer1.mediaCollection.add(OpenFileDialog1.FileName)
                 PlayList.ListBox1.Items.Add(PARTYBLaster.AxMediaPlayer1.currentMedia.name)
+                PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
+                PlayList.mediaArray(PlayList.count) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
+                PlayList.count = PlayList.count + 1
                 PARTYBLaster.Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
             Else
             End If

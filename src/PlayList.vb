@@ -13,7 +13,8 @@ Public Class PlayList
     Public urlArray(30) As String
     Public mediaArray(30) As String
     ''' <summary>
-    ''' Number of array slots filled so far; the next added file goes into slot count.
+    ''' Number of array slots filled, one for each row in the same order; the next added file goes
+    ''' into slot count.
     ''' </summary>
     Public count As Integer = 0
 
@@ -108,7 +109,7 @@ Public Class PlayList
         Dim Ctr1 As Integer
         If e.KeyCode = Keys.Delete And ListBox1.SelectedItem <> "" Then
             For Ctr1 = 0 To count - 1
-                If ListBox1.SelectedItem = mediaArray(Ctr1) Then
+                If Ctr1 = ListBox1.SelectedIndex Then
                     ' When a row exists above the selected one, the slot takes that earlier
                     ' entry's path and name and the player loads it.
                     If ListBox1.SelectedIndex - 1 <> -1 Then
@@ -117,7 +118,7 @@ Public Class PlayList
                         PARTYBLaster.Label2.Text = ListBox1.Items.Item(ListBox1.SelectedIndex - 1)
                         PARTYBLaster.AxMediaPlayer1.URL() = urlArray(Ctr1)
                         PARTYBLaster.StatusBarPanel1.Text = urlArray(Ctr1)
-                        ListBox1.Items.Remove(ListBox1.SelectedItem)
+                        ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                     ElseIf ListBox1.Items.Count = 1 Then
                         PARTYBLaster.StatusBarPanel1.Text = "Ready"
                         PARTYBLaster.Label2.Text = "Welcome to DomPlayer..."
@@ -135,6 +136,12 @@ Public Class PlayList
                             ListBox1.Items.Remove(ListBox1.SelectedItem)
                         End If
                     End If
+                    ' The row's slot goes with it, so the rows below keep the slots at their indices.
+                    count = count - 1
+                    Array.Copy(urlArray, Ctr1 + 1, urlArray, Ctr1, count - Ctr1)
+                    Array.Copy(mediaArray, Ctr1 + 1, mediaArray, Ctr1, count - Ctr1)
+                    urlArray(count) = Nothing
+                    mediaArray(count) = Nothing
 
                 End If
 
@@ -226,14 +233,14 @@ Public Class PlayList
     Private Sub del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles del.Click
         Dim Ctr1 As Integer
         For Ctr1 = 0 To count - 1
-            If ListBox1.SelectedItem = mediaArray(Ctr1) Then
+            If Ctr1 = ListBox1.SelectedIndex Then
                 If ListBox1.SelectedIndex - 1 <> -1 Then
                     urlArray(Ctr1) = urlArray(Ctr1 - 1)
                     mediaArray(Ctr1) = mediaArray(Ctr1 - 1)
                     PARTYBLaster.Label2.Text = ListBox1.Items.Item(ListBox1.SelectedIndex - 1)
                     PARTYBLaster.AxMediaPlayer1.URL() = urlArray(Ctr1)
                     PARTYBLaster.StatusBarPanel1.Text = urlArray(Ctr1)
-                    ListBox1.Items.Remove(ListBox1.SelectedItem)
+                    ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                 ElseIf ListBox1.Items.Count = 1 Then
                     PARTYBLaster.StatusBarPanel1.Text = "Ready"
                     PARTYBLaster.Label2.Text = "Ready"
@@ -252,6 +259,11 @@ Public Class PlayList
                     End If
 
                 End If
+                count = count - 1
+                Array.Copy(urlArray, Ctr1 + 1, urlArray, Ctr1, count - Ctr1)
+                Array.Copy(mediaArray, Ctr1 + 1, mediaArray, Ctr1, count - Ctr1)
+                urlArray(count) = Nothing
+                mediaArray(count) = Nothing
 
 
             End If
@@ -278,6 +290,9 @@ Public Class PlayList
 
         Else
             ListBox1.Items.Clear()
+            Array.Clear(urlArray, 0, urlArray.Length)
+            Array.Clear(mediaArray, 0, mediaArray.Length)
+            count = 0
             ' Stopping first and then clearing the URL leaves nothing loaded in the player.
             PARTYBLaster.AxMediaPlayer1.Ctlcontrols.stop()
             PARTYBLaster.AxMediaPlayer1.URL() = ""

@@ -36,6 +36,8 @@ Public Class CompactWindowTests
                    Assert.Equal(PlayState.Playing, player.Ctlcontrols.playState)
                    Assert.True(main.isPause)
                    Assert.Equal("one", main.Label2.Text)
+                   Assert.Equal(one, My.Forms.PlayList.urlArray(0))
+                   Assert.Equal(1, My.Forms.PlayList.count)
                    Ui.Raise(compact.Label1, "Click")
                    Assert.Equal(PlayState.Paused, player.Ctlcontrols.playState)
                    Assert.False(main.isPause)

@@ -72,7 +72,13 @@ Public Class PlayListTests
                    Dim list As PlayList = My.Forms.PlayList
                    Dim one As String = Ui.Wav("one")
                    Dim two As String = Ui.Wav("two")
-                   Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(one, two))
+                   Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(one, two, one))
+                   list.ListBox1.SelectedIndex = 2
+                   Ui.Raise(list.ListBox1, "KeyUp", New KeyEventArgs(Keys.Delete))
+                   Assert.Equal({"one", "two"}, Ui.Rows(list))
+                   Assert.Equal(two, main.AxMediaPlayer1.URL)
+                   Assert.Equal({one, two, Nothing}, list.urlArray.Take(3))
+                   Assert.Equal(2, list.count)
                    list.ListBox1.SelectedIndex = 0
                    Ui.Raise(list.ListBox1, "KeyUp", New KeyEventArgs(Keys.Delete))
                    Assert.Equal({"two"}, Ui.Rows(list))
@@ -93,6 +99,7 @@ Public Class PlayListTests
                    Ui.Raise(list.ListBox1, "DoubleClick")
                    Ui.Raise(list.del, "Click")
                    Assert.Empty(Ui.Rows(list))
+                   Assert.Equal(0, list.count)
                    Assert.Equal("", main.AxMediaPlayer1.URL)
                    Assert.Equal("Ready", main.StatusBarPanel1.Text)
                    Assert.Equal("Ready", main.Label2.Text)
@@ -120,6 +127,8 @@ Public Class PlayListTests
                    Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(Ui.Wav("one")))
                    Ui.Raise(list.clearButton, "Click")
                    Assert.Empty(Ui.Rows(list))
+                   Assert.Equal(0, list.count)
+                   Assert.Null(list.urlArray(0))
                    Assert.Equal("", main.AxMediaPlayer1.URL)
                    Assert.Equal(PlayState.Stopped, main.AxMediaPlayer1.Ctlcontrols.playState)
                    Assert.Equal("Welcome to DomPlayer...", main.Label2.Text)
