@@ -7,8 +7,8 @@ Public Class PlayList
     Private isSizable As Boolean = False
     Private isMax As Boolean = False
     ''' <summary>
-    ''' Both arrays have 31 slots (0 to 30), so adding an entry beyond slot 30 throws
-    ''' IndexOutOfRangeException.
+    ''' Both arrays start with 31 slots (0 to 30) and grow when an added file needs a slot past
+    ''' the last one.
     ''' </summary>
     Public urlArray(30) As String
     Public mediaArray(30) As String
@@ -35,6 +35,10 @@ Public Class PlayList
         Dim files() As String = e.Data.GetData(DataFormats.FileDrop, True)
         ' Upper bound, not length: dropping 2 files gives 1, so the loop runs for i = 0 and 1.
         Dim fileNum As Integer = files.GetUpperBound(0)
+        If count + fileNum > urlArray.GetUpperBound(0) Then
+            ReDim Preserve urlArray(count + fileNum)
+            ReDim Preserve mediaArray(count + fileNum)
+        End If
         For i As Integer = 0 To fileNum
             PARTYBLaster.AxMediaPlayer1.mediaCollection.add(files(i))
 
@@ -204,6 +208,10 @@ Public Class PlayList
             PARTYBLaster.AxMediaPlayer1.mediaCollection.add(PARTYBLaster.AxMediaPlayer1.URL)
             ListBox1.Items.Add(PARTYBLaster.AxMediaPlayer1.currentMedia.name())
             PARTYBLaster.StatusBar1.Panels.Item(0).Text = PARTYBLaster.AxMediaPlayer1.URL
+            If count > urlArray.GetUpperBound(0) Then
+                ReDim Preserve urlArray(count)
+                ReDim Preserve mediaArray(count)
+            End If
             urlArray(count) = OpenFileDialog1.FileName
             mediaArray(count) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
             count = count + 1

@@ -38,6 +38,9 @@ Public Class PlayListTests
                    Assert.Equal(3, list.count)
                    Assert.Equal(two, main.AxMediaPlayer1.URL)
                    Assert.Equal("two", main.Label2.Text)
+                   Ui.Raise(list.ListBox1, "DragDrop", Ui.DropFiles(Enumerable.Repeat(two, 29).ToArray()))
+                   Assert.Equal(32, list.count)
+                   Assert.Equal(two, list.urlArray(31))
                End Sub)
     End Sub
 
