@@ -194,7 +194,7 @@ Public Class PlayList
 
     Private Sub add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles add.Click
         ' FileName is cleared first because the dialog result is not checked. A cancelled dialog
-        ' leaves it empty, and the Else branch runs.
+        ' leaves it empty, and the play button stays usable only if a file is already loaded.
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
         If OpenFileDialog1.FileName <> "" Then
@@ -228,7 +228,7 @@ Public Class PlayList
             PARTYBLaster.PictureBox20.Visible = False
 
             PARTYBLaster.PictureBox5.Visible = True
-        Else
+        ElseIf PARTYBLaster.AxMediaPlayer1.URL = "" Then
             PARTYBLaster.playButton.Enabled = False
         End If
 
