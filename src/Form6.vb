@@ -59,6 +59,7 @@ Public Class Form6
         ' An empty URL means nothing is loaded yet, so a file is asked for first.
         If PARTYBLaster.AxMediaPlayer1.URL = "" Then
 
+            OpenFileDialog1.FileName = ""
             OpenFileDialog1.ShowDialog()
             If OpenFileDialog1.FileName <> "" Then
                 PARTYBLaster.Timer1.Enabled = True

@@ -170,6 +170,10 @@ Public Class PlayListTests
                    Ui.AnswerDialog(Nothing)
                    Ui.Raise(My.Forms.PlayList.add, "Click")
                    Assert.False(main.playButton.Enabled)
+                   Ui.AnswerDialog(Ui.Wav("one"))
+                   Ui.Raise(My.Forms.Form6.Label1, "Click")
+                   My.Forms.PlayList.ListBox1.SelectedIndex = 0
+                   Ui.Raise(My.Forms.PlayList.del, "Click")
                    Ui.AnswerDialog(Nothing)
                    Ui.Raise(My.Forms.Form6.Label1, "Click")
                    Assert.Equal("", main.AxMediaPlayer1.URL)
