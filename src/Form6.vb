@@ -13,10 +13,7 @@ Public Class Form6
         ' give 2.
         Dim filecount As Integer = filearray.GetUpperBound(filecount)
         Dim j As Integer
-        If PlayList.count + filecount > PlayList.urlArray.GetUpperBound(0) Then
-            ReDim Preserve PlayList.urlArray(PlayList.count + filecount)
-            ReDim Preserve PlayList.mediaArray(PlayList.count + filecount)
-        End If
+        PlayList.MakeRoom(filecount + 1)
         For j = 0 To filecount
             PARTYBLaster.AxMediaPlayer1.mediaCollection.add(filearray(j))
 
@@ -67,10 +64,7 @@ Public Class Form6
                 PARTYBLaster.PictureBox1.Hide()
                 PARTYBLaster.AxMediaPlayer1.mediaCollection.add(OpenFileDialog1.FileName)
                 PlayList.ListBox1.Items.Add(PARTYBLaster.AxMediaPlayer1.currentMedia.name)
-                If PlayList.count > PlayList.urlArray.GetUpperBound(0) Then
-                    ReDim Preserve PlayList.urlArray(PlayList.count)
-                    ReDim Preserve PlayList.mediaArray(PlayList.count)
-                End If
+                PlayList.MakeRoom(1)
                 PlayList.urlArray(PlayList.count) = OpenFileDialog1.FileName
                 PlayList.mediaArray(PlayList.count) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
                 PlayList.count = PlayList.count + 1

@@ -35,10 +35,7 @@ Public Class PlayList
         Dim files() As String = e.Data.GetData(DataFormats.FileDrop, True)
         ' Upper bound, not length: dropping 2 files gives 1, so the loop runs for i = 0 and 1.
         Dim fileNum As Integer = files.GetUpperBound(0)
-        If count + fileNum > urlArray.GetUpperBound(0) Then
-            ReDim Preserve urlArray(count + fileNum)
-            ReDim Preserve mediaArray(count + fileNum)
-        End If
+        MakeRoom(fileNum + 1)
         For i As Integer = 0 To fileNum
             PARTYBLaster.AxMediaPlayer1.mediaCollection.add(files(i))
 
@@ -140,12 +137,7 @@ Public Class PlayList
                             ListBox1.Items.Remove(ListBox1.SelectedItem)
                         End If
                     End If
-                    ' The row's slot goes with it, so the rows below keep the slots at their indices.
-                    count = count - 1
-                    Array.Copy(urlArray, Ctr1 + 1, urlArray, Ctr1, count - Ctr1)
-                    Array.Copy(mediaArray, Ctr1 + 1, mediaArray, Ctr1, count - Ctr1)
-                    urlArray(count) = Nothing
-                    mediaArray(count) = Nothing
+                    RemoveSlot(Ctr1)
 
                 End If
 
@@ -208,10 +200,7 @@ Public Class PlayList
             PARTYBLaster.AxMediaPlayer1.mediaCollection.add(PARTYBLaster.AxMediaPlayer1.URL)
             ListBox1.Items.Add(PARTYBLaster.AxMediaPlayer1.currentMedia.name())
             PARTYBLaster.StatusBar1.Panels.Item(0).Text = PARTYBLaster.AxMediaPlayer1.URL
-            If count > urlArray.GetUpperBound(0) Then
-                ReDim Preserve urlArray(count)
-                ReDim Preserve mediaArray(count)
-            End If
+            MakeRoom(1)
             urlArray(count) = OpenFileDialog1.FileName
             mediaArray(count) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
             count = count + 1
@@ -267,11 +256,7 @@ Public Class PlayList
                     End If
 
                 End If
-                count = count - 1
-                Array.Copy(urlArray, Ctr1 + 1, urlArray, Ctr1, count - Ctr1)
-                Array.Copy(mediaArray, Ctr1 + 1, mediaArray, Ctr1, count - Ctr1)
-                urlArray(count) = Nothing
-                mediaArray(count) = Nothing
+                RemoveSlot(Ctr1)
 
 
             End If
@@ -310,6 +295,27 @@ Public Class PlayList
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Grows both arrays, where needed, so that the n slots from count on exist.
+    ''' </summary>
+    Public Sub MakeRoom(ByVal n As Integer)
+        If count + n - 1 > urlArray.GetUpperBound(0) Then
+            ReDim Preserve urlArray(count + n - 1)
+            ReDim Preserve mediaArray(count + n - 1)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Removes a deleted row's slot, so the rows below keep the slots at their indices.
+    ''' </summary>
+    Private Sub RemoveSlot(ByVal slot As Integer)
+        count = count - 1
+        Array.Copy(urlArray, slot + 1, urlArray, slot, count - slot)
+        Array.Copy(mediaArray, slot + 1, mediaArray, slot, count - slot)
+        urlArray(count) = Nothing
+        mediaArray(count) = Nothing
     End Sub
 
     Private Sub PlayList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
