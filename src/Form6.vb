@@ -74,8 +74,8 @@ Public Class Form6
         Else
             PARTYBLaster.TrackBar1.Enabled = True
         End If
-        ' isPause is True while playing: this branch plays and sets it, the other pauses.
-        If PARTYBLaster.isPause <> True Then
+        ' This branch plays and sets isPlaying, the other pauses.
+        If PARTYBLaster.isPlaying <> True Then
             Timer1.Enabled = True
             PictureBox5.Visible = True
             PARTYBLaster.AxMediaPlayer1.Ctlcontrols.play()
@@ -85,11 +85,11 @@ Public Class Form6
             If PARTYBLaster.AxMediaPlayer1.currentMedia.name <> "" Then
                 PARTYBLaster.Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
             End If
-            PARTYBLaster.isPause = True
+            PARTYBLaster.isPlaying = True
             PARTYBLaster.stopButton.Enabled = True
             PARTYBLaster.fullButton.Enabled = True
         Else
-            PARTYBLaster.isPause = False
+            PARTYBLaster.isPlaying = False
             PARTYBLaster.AxMediaPlayer1.Ctlcontrols.pause()
             PARTYBLaster.Timer1.Enabled = False
             PARTYBLaster.fullButton.Enabled = True
@@ -97,10 +97,10 @@ Public Class Form6
     End Sub
 
     ''' <summary>
-    ''' Clearing isPause lets the next Label1 click resume playback.
+    ''' Clearing isPlaying lets the next Label1 click resume playback.
     ''' </summary>
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
-        PARTYBLaster.isPause = False
+        PARTYBLaster.isPlaying = False
         PARTYBLaster.AxMediaPlayer1.Ctlcontrols.pause()
         Timer1.Enabled = False
         PARTYBLaster.fullButton.Enabled = True

@@ -4,10 +4,9 @@
 Public Class PARTYBLaster
 
     ''' <summary>
-    ''' True while playing: playing from the playlist or the compact window sets it, a pause or a
-    ''' delete clears it.
+    ''' Playing from the playlist or the compact window sets it, a pause or a delete clears it.
     ''' </summary>
-    Public isPause As Boolean
+    Public isPlaying As Boolean
 
     Private Sub playlistButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles playlistButton.Click
         PlayList.Show()

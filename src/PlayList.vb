@@ -94,7 +94,7 @@ Public Class PlayList
             PARTYBLaster.Timer1.Enabled = True
             PARTYBLaster.AxMediaPlayer1.Ctlcontrols.play()
             PARTYBLaster.PictureBox1.Hide()
-            PARTYBLaster.isPause = True
+            PARTYBLaster.isPlaying = True
             PARTYBLaster.stopButton.Enabled = True
             PARTYBLaster.fullButton.Enabled = True
             PARTYBLaster.Label9.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.durationString
@@ -144,7 +144,7 @@ Public Class PlayList
             Next Ctr1
             ' After a delete, playback is always stopped and rewound to the start, whichever
             ' branch ran.
-            PARTYBLaster.isPause = False
+            PARTYBLaster.isPlaying = False
             PARTYBLaster.stopButton.Enabled = False
             PARTYBLaster.AxMediaPlayer1.Ctlcontrols.stop()
             PARTYBLaster.PictureBox1.Show()
@@ -174,7 +174,7 @@ Public Class PlayList
                 PARTYBLaster.Timer1.Enabled = True
                 PARTYBLaster.AxMediaPlayer1.Ctlcontrols.play()
                 PARTYBLaster.PictureBox1.Hide()
-                PARTYBLaster.isPause = True
+                PARTYBLaster.isPlaying = True
                 PARTYBLaster.stopButton.Enabled = True
                 PARTYBLaster.fullButton.Enabled = True
             End If
@@ -206,7 +206,7 @@ Public Class PlayList
             count = count + 1
             PARTYBLaster.Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
             PARTYBLaster.playButton.Enabled = True
-            PARTYBLaster.isPause = True
+            PARTYBLaster.isPlaying = True
             PARTYBLaster.PictureBox5.Visible = True
             PARTYBLaster.fullButton.Enabled = False
             PARTYBLaster.preButton.Enabled = True
@@ -262,7 +262,7 @@ Public Class PlayList
             End If
 
         Next Ctr1
-        PARTYBLaster.isPause = False
+        PARTYBLaster.isPlaying = False
         PARTYBLaster.stopButton.Enabled = False
         PARTYBLaster.AxMediaPlayer1.Ctlcontrols.stop()
         PARTYBLaster.PictureBox1.Show()

@@ -57,7 +57,7 @@ Public Class PlayListTests
                    Ui.Raise(list.ListBox1, "DoubleClick")
                    Assert.Equal(one, main.AxMediaPlayer1.URL)
                    Assert.Equal(PlayState.Playing, main.AxMediaPlayer1.Ctlcontrols.playState)
-                   Assert.True(main.isPause)
+                   Assert.True(main.isPlaying)
                    Assert.Equal("one", main.Label2.Text)
                    Assert.Equal(one, main.StatusBarPanel1.Text)
                    Assert.Equal("00:02", main.Label9.Text)
@@ -88,7 +88,7 @@ Public Class PlayListTests
                    Assert.Equal(two, main.AxMediaPlayer1.URL)
                    Assert.Equal("two", main.Label2.Text)
                    Assert.Equal(PlayState.Stopped, main.AxMediaPlayer1.Ctlcontrols.playState)
-                   Assert.False(main.isPause)
+                   Assert.False(main.isPlaying)
                End Sub)
     End Sub
 
