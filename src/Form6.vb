@@ -9,15 +9,12 @@ Public Class Form6
 
     Private Sub Form6_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Dim filearray As String() = e.Data.GetData(DataFormats.FileDrop, True)
-        ' filecount is still 0 here, so this reads the upper bound of dimension 0: 3 dropped files
-        ' give 2.
-        Dim filecount As Integer = filearray.GetUpperBound(filecount)
+        ' The upper bound, not the length: 3 dropped files give 2.
+        Dim lastFile As Integer = filearray.GetUpperBound(0)
         Dim j As Integer
-        PlayList.MakeRoom(filecount + 1)
-        For j = 0 To filecount
+        PlayList.MakeRoom(lastFile + 1)
+        For j = 0 To lastFile
             PARTYBLaster.AxMediaPlayer1.mediaCollection.add(filearray(j))
-
-            Dim filetempname As String = System.IO.Path.GetFileName(filearray(j))
             ' Loading each file fills currentMedia with its name; the last file dropped stays
             ' current.
             PARTYBLaster.AxMediaPlayer1.URL = filearray(j)
@@ -30,7 +27,7 @@ Public Class Form6
 
         Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
 
-        ' After the loop j is one past filecount, which is the number dropped: 3 files dropped on
+        ' After the loop j is one past lastFile, which is the number dropped: 3 files dropped on
         ' a count of 1 fill slots 1 to 3 and leave count at 4.
         PlayList.count = PlayList.count + j
         PlayList.Show()

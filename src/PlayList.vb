@@ -34,12 +34,10 @@ Public Class PlayList
         ' With FileDrop data this is an array of full paths, one per dropped item.
         Dim files() As String = e.Data.GetData(DataFormats.FileDrop, True)
         ' Upper bound, not length: dropping 2 files gives 1, so the loop runs for i = 0 and 1.
-        Dim fileNum As Integer = files.GetUpperBound(0)
-        MakeRoom(fileNum + 1)
-        For i As Integer = 0 To fileNum
+        Dim lastFile As Integer = files.GetUpperBound(0)
+        MakeRoom(lastFile + 1)
+        For i As Integer = 0 To lastFile
             PARTYBLaster.AxMediaPlayer1.mediaCollection.add(files(i))
-
-            Dim match3 As String = System.IO.Path.GetFileName(files(i))
 
             ' The URL is set before currentMedia is read, so the name stored below belongs to this
             ' file.
@@ -49,7 +47,7 @@ Public Class PlayList
             mediaArray(count + i) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
         Next i
         ' For example, count 3 with 2 dropped files fills slots 3 and 4 and leaves count at 5.
-        count = count + fileNum + 1
+        count = count + lastFile + 1
         PARTYBLaster.Timer1.Enabled = True
 
         PARTYBLaster.Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
