@@ -77,7 +77,7 @@ Public Class PlayList
         If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Dim i As Integer = 0
         Dim Ctr As Integer = 0
-        ' Scans all 31 slots. Unfilled slots hold Nothing and never equal the selected item.
+        ' Scans every slot. Unfilled slots hold Nothing and never equal the selected item.
         For Ctr = 0 To urlArray.Length - 1
             If ListBox1.SelectedItem.Equals(mediaArray(Ctr)) Then
                 PARTYBLaster.AxMediaPlayer1.URL() = urlArray(Ctr)
