@@ -66,7 +66,6 @@ Public Class Form6
                 PlayList.mediaArray(PlayList.count) = PARTYBLaster.AxMediaPlayer1.currentMedia.name
                 PlayList.count = PlayList.count + 1
                 PARTYBLaster.Label2.Text = PARTYBLaster.AxMediaPlayer1.currentMedia.name
-            Else
             End If
         Else
             PARTYBLaster.TrackBar1.Enabled = True
